@@ -1,0 +1,104 @@
+Imports System.IO
+Imports System.Net
+
+Public Class frmUpdate
+#Region "Private Members"
+    Private _List As New List(Of Update) With {.Capacity = 0}
+#End Region
+
+#Region "Public Properties"
+    Public Property UpdateList() As List(Of Update)
+        Get
+            Return _List
+        End Get
+        Set(ByVal value As List(Of Update))
+            _List = value
+        End Set
+    End Property
+#End Region
+
+#Region "Events"
+    Public Event ExitAppliation()
+#End Region
+
+#Region "Methods"
+    Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
+        DialogResult = Windows.Forms.DialogResult.Cancel
+        Me.Close()
+
+
+    End Sub
+
+    Private Sub btnDownload_Click(sender As Object, e As EventArgs) Handles btnDownload.Click
+        If (lstUpdates.SelectedIndex >= 0) Then
+            Dim tempFolder As String = Path.GetFullPath(My.Computer.FileSystem.SpecialDirectories.Temp)
+            Dim targetPath As String = Path.GetFullPath(Path.Combine(tempFolder, UpdateList.Item(lstUpdates.SelectedIndex).FileName))
+            If Not targetPath.StartsWith(tempFolder.TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar, StringComparison.OrdinalIgnoreCase) Then
+                Return
+            End If
+            fdlDownloader.URL = UpdateList.Item(lstUpdates.SelectedIndex).Link
+            fdlDownloader.Path = targetPath
+            If (CheckForInternetConnection) Then
+                fdlDownloader.StartDownload()
+            Else
+                msgConnection.Show(Me)
+            End If
+        Else
+        End If
+    End Sub
+
+    Private Sub lstUpdates_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstUpdates.SelectedIndexChanged
+        txtLog.Text = UpdateList.Item(lstUpdates.SelectedIndex).Changes
+    End Sub
+
+    Private Sub fdlDownloader_ProgressChanged(_Progress As Integer) Handles fdlDownloader.ProgressChanged
+        ProgressBarControl1.EditValue = _Progress
+    End Sub
+
+    Private Sub fdlDownloader_DownloadStarted() Handles fdlDownloader.DownloadStarted
+        btnDownload.Enabled = False
+    End Sub
+
+    Private Sub fdlDownloader_DownloadFinished() Handles fdlDownloader.DownloadFinished
+        btnDownload.Enabled = True
+        Process.Start(fdlDownloader.Path)
+        RaiseEvent ExitAppliation()
+    End Sub
+
+    Private Sub frmUpdate_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        lstUpdates.DisplayMember = "Version"
+        lstUpdates.ValueMember = "Version"
+        lstUpdates.DataSource = UpdateList
+    End Sub
+
+    Private Sub lstUpdates_Click(sender As Object, e As EventArgs) Handles lstUpdates.Click
+        Try
+            lstUpdates_SelectedIndexChanged(Nothing, Nothing)
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Function CheckForInternetConnection() As Boolean
+        Try
+            Using webClient = New WebClient()
+
+                Using stream = webClient.OpenRead("http://www.google.com")
+
+                    Return True
+
+                End Using
+
+            End Using
+
+        Catch
+
+            Return False
+
+        End Try
+
+    End Function
+
+#End Region
+
+End Class

@@ -1,0 +1,121 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class frmTrialAlertFa
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Required by the Windows Form Designer
+
+    Friend WithEvents LayoutControlItem60 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem61 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblSoftware As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblDescription As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents pbCompany As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents pbLogo As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem4 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem3 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents LayoutControlItem5 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem6 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem35 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem62 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem63 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem18 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem19 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents SimpleSeparator1 As DevExpress.XtraLayout.SimpleSeparator
+    Friend WithEvents SimpleSeparator2 As DevExpress.XtraLayout.SimpleSeparator
+    ''' <summary>
+    ''' This Windows Forms timer raises Tick on the UI thread, so its handler may update controls
+    ''' directly. A long-running Tick handler freezes the dialog for that long.
+    ''' </summary>
+    Friend WithEvents tmrAuto As System.Windows.Forms.Timer
+    ''' <summary>
+    ''' DoWork runs on a thread-pool thread, so it must not read or set any control on this form.
+    ''' ProgressChanged and RunWorkerCompleted are raised back on the UI thread when RunWorkerAsync
+    ''' is called from it, so results should be applied to controls there.
+    ''' </summary>
+    Friend WithEvents bgwAdvertisemenrt As System.ComponentModel.BackgroundWorker
+    Friend WithEvents msgSubmitted As Message
+    Friend WithEvents msgAleadySubmited As Message
+    Friend WithEvents msgInvalidSerial As Message
+    Friend WithEvents msgActivated As Message
+    Friend WithEvents msgAccess As Message
+    Friend WithEvents msgRequestCreated As Message
+    Friend WithEvents msgError As Message
+    Friend WithEvents msgSpeed As Message
+    ''' <summary>
+    ''' These four fields are independent WithEvents instances. A handler bound with Handles to one
+    ''' of them does not receive events from the others.
+    ''' </summary>
+    Friend WithEvents fdlDownloader_0 As FileDownloader
+    Friend WithEvents fdlDownloader_1 As FileDownloader
+    Friend WithEvents fdlDownloader_2 As FileDownloader
+    Friend WithEvents msgSent As Message
+    Friend WithEvents msgInvalid As Message
+    Friend WithEvents fdlDownloader_3 As FileDownloader
+    Friend WithEvents msgSubmittedTrial As Message
+    Friend WithEvents msgAccessDir As Message
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LayoutControlItem40 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem10 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents msgErrorAct As Message
+    ''' <summary>
+    ''' DefaultLookAndFeel sets the skin for every DevExpress control in the application that uses
+    ''' the default look and feel, not only the controls on this dialog.
+    ''' </summary>
+    Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
+    Friend WithEvents LayoutControlGroup6 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlGroup7 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlGroup8 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents btnOffline As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LayoutControlGroup10 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents EmptySpaceItem11 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents LayoutControlItem28 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents chkTrial As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LayoutControlItem16 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents PanelControl1 As uc_Offers
+    Friend WithEvents LayoutControlItem19 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents chkUpgrade As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LayoutControlItem7 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnReactivate As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents LayoutControlItem33 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents LayoutControlItem17 As DevExpress.XtraLayout.LayoutControlItem
+
+    ''' <summary>
+    ''' These String fields are Nothing until code assigns them, so any read that can happen before
+    ''' assignment has to allow for Nothing.
+    ''' </summary>
+    Private _savedSerialNumber As String
+    Private _savedLicenseKey As String
+    ''' <summary>
+    ''' This Integer starts at 0. If it is ever incremented without a bound, it overflows past
+    ''' Integer.MaxValue (2147483647), which throws OverflowException under the default checked
+    ''' arithmetic.
+    ''' </summary>
+    Private _counter As Integer
+    ''' <summary>
+    ''' This field is Nothing until it is assigned. Calling a member on it earlier throws
+    ''' NullReferenceException.
+    ''' </summary>
+    Private _securityHelper As MZSecurity
+
+    Private _savedEmail As String
+    Private _savedFirstName As String
+    Private _savedLastName As String
+    Private _savedCompany As String
+
+    ''' <summary>
+    ''' Image holds GDI+ resources until it is disposed. Assigning a new Image to one of these
+    ''' fields does not release the one it replaces. If the same Image is also set on a PictureEdit,
+    ''' disposing it while it is still shown leaves that control with an unusable image.
+    ''' </summary>
+    Private _adImageOne As Image
+    Private _adImageTwo As Image
+    Private _adImageThree As Image
+    Private _logoImage As Image
+
+End Class
