@@ -69,6 +69,7 @@ Public Class frmMessage
     Property WinLoc As Point
         Set(ByVal value As Point)
             _WinLoc = value
+            Location = value
         End Set
         Get
             Return _WinLoc
