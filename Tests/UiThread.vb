@@ -1,4 +1,5 @@
 Imports System.Collections.Concurrent
+Imports System.Runtime.CompilerServices
 Imports System.Threading
 
 ''' <summary>Runs every test's windows on one long-lived STA thread, as a host program's UI thread.</summary>
@@ -34,32 +35,36 @@ Friend Module UiThread
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
-    ''' <summary>Starts the window-showing call and hands the first visible window of type T to inspect.</summary>
+    ''' <summary>
+    ''' On the UI thread: once a window of type T shows, hands it to inspect, then closes it if inspect
+    ''' left it open. What inspect throws is kept in failure.
+    ''' </summary>
+    Public Sub WhenShown(Of T As Form)(inspect As Action(Of T), failure As StrongBox(Of Exception))
+        Dim timer As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim frm = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                                   If frm Is Nothing Then Return
+                                   timer.Dispose()
+                                   Try
+                                       inspect(frm)
+                                   Catch ex As Exception
+                                       failure.Value = ex
+                                   Finally
+                                       If frm.Visible Then frm.Close()
+                                   End Try
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>Makes the window-showing call on the UI thread and hands the first visible window of type T to inspect.</summary>
     Public Function ShowAndInspect(Of T As Form, R)(show As Func(Of R), inspect As Action(Of T)) As R
         Dim result As R
-        Dim failure As Exception = Nothing
+        Dim failure As New StrongBox(Of Exception)
         Run(Sub()
-                Dim timer As New Windows.Forms.Timer With {.Interval = 50}
-                AddHandler timer.Tick, Sub()
-                                           Dim frm = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
-                                           If frm Is Nothing Then Return
-                                           timer.Stop()
-                                           Try
-                                               inspect(frm)
-                                           Catch ex As Exception
-                                               failure = ex
-                                           Finally
-                                               If frm.Visible Then frm.Close()
-                                           End Try
-                                       End Sub
-                timer.Start()
-                Try
-                    result = show()
-                Finally
-                    timer.Dispose()
-                End Try
+                WhenShown(inspect, failure)
+                result = show()
             End Sub)
-        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+        If failure.Value IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure.Value).Throw()
         Return result
     End Function
 End Module

@@ -83,7 +83,7 @@ Public Class frmUpdate
         Try
             Using webClient = New WebClient()
 
-                Using stream = webClient.OpenRead("http://www.google.com")
+                Using stream = webClient.OpenRead(My.Settings.ConnectionCheckAddress)
 
                     Return True
 

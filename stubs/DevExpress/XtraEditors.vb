@@ -5,6 +5,9 @@ Imports DevExpress.Utils
 Namespace DevExpress.XtraEditors
     Public Class XtraForm
         Inherits Form
+
+        ''' <summary>Held only: the stand-in keeps the designer's pixel layout, as Mono's fonts differ.</summary>
+        Public Shadows Property AutoScaleMode As AutoScaleMode
     End Class
 
     Public Enum LabelAutoSizeMode
