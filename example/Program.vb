@@ -11,8 +11,10 @@ Module Program
                 ShowMessage()
             Case "update"
                 ShowUpdate()
+            Case "licence"
+                Licence(args.Skip(1).ToArray())
             Case Else
-                Console.WriteLine("usage: example message|update")
+                Console.WriteLine("usage: example message|update|licence [show|info|about|offers|deactivate|reactivate CODE]")
                 Return 1
         End Select
         Return 0
@@ -42,5 +44,19 @@ Module Program
                                            frm.Close()
                                        End Sub
         Console.WriteLine("DialogResult: " & frm.ShowDialog().ToString())
+    End Sub
+    Sub Licence(args As String())
+        ' The host's part: its name, version, logo, lock mode and trial limits.
+        Dim licenser As New TelvaLin.Licenser.Licenser With {
+            .Software = "Example",
+            .Version = "1.0",
+            .Description = "The example host of the TelvaLin libraries",
+            .Logo = New Bitmap(64, 64),
+            .LockMode = TelvaLin.Licenser.LockModes.DaysExe}
+        TelvaLin.Licenser.mduGeneralParameters.ExpirationDays = 30
+        TelvaLin.Licenser.mduGeneralParameters.Executions = 50
+        Console.WriteLine("State: " & licenser._GetLicenseState().ToString())
+        Console.WriteLine("Remaining days: " & TelvaLin.Licenser._GetRemaingDays())
+        Console.WriteLine("Remaining executions: " & TelvaLin.Licenser._GetRemaingExecution())
     End Sub
 End Module

@@ -25,6 +25,7 @@ Public Class Licenser
             End Get
             Set(ByVal value As LockModes)
                 _LockMode = value
+                LicenseStorage.LicenseFile.LockMode = value
             End Set
         End Property
         ''' <summary>

@@ -41,4 +41,47 @@ Partial Public Class frmTrialAlert
     Private _advertisementImage2 As System.Drawing.Image
 #End Region
 
+
+#Region "Advertisement"
+    ''' <summary>The advert shown in AdPictureFirst (image size 328;248).</summary>
+    Public Property Advertise_0() As Image
+        Get
+            Return AdPictureFirst.Image
+        End Get
+        Set(ByVal value As Image)
+            AdPictureFirst.Image = value
+        End Set
+    End Property
+
+    ''' <summary>The advert shown in AdPictureSecond (image size 328;122).</summary>
+    Public Property Advertise_1() As Image
+        Get
+            Return AdPictureSecond.Image
+        End Get
+        Set(ByVal value As Image)
+            AdPictureSecond.Image = value
+        End Set
+    End Property
+
+    ''' <summary>The advert shown in AdPictureThird (image size 328;122).</summary>
+    Public Property Advertise_2() As Image
+        Get
+            Return AdPictureThird.Image
+        End Get
+        Set(ByVal value As Image)
+            AdPictureThird.Image = value
+        End Set
+    End Property
+
+    ''' <summary>The advert shown in PictureBox1 (image size 326;118).</summary>
+    Public Property Advertise_3() As Image
+        Get
+            Return PictureBox1.Image
+        End Get
+        Set(ByVal value As Image)
+            PictureBox1.Image = value
+        End Set
+    End Property
+#End Region
+
 End Class

@@ -36,14 +36,14 @@ Partial Public Class frmTrialAlertFa
     ''' is called from it, so results should be applied to controls there.
     ''' </summary>
     Friend WithEvents bgwAdvertisemenrt As System.ComponentModel.BackgroundWorker
-    Friend WithEvents msgSubmitted As Message
-    Friend WithEvents msgAleadySubmited As Message
-    Friend WithEvents msgInvalidSerial As Message
-    Friend WithEvents msgActivated As Message
-    Friend WithEvents msgAccess As Message
-    Friend WithEvents msgRequestCreated As Message
-    Friend WithEvents msgError As Message
-    Friend WithEvents msgSpeed As Message
+    Friend WithEvents msgSubmitted As TelvaLin.Message.Message
+    Friend WithEvents msgAleadySubmited As TelvaLin.Message.Message
+    Friend WithEvents msgInvalidSerial As TelvaLin.Message.Message
+    Friend WithEvents msgActivated As TelvaLin.Message.Message
+    Friend WithEvents msgAccess As TelvaLin.Message.Message
+    Friend WithEvents msgRequestCreated As TelvaLin.Message.Message
+    Friend WithEvents msgError As TelvaLin.Message.Message
+    Friend WithEvents msgSpeed As TelvaLin.Message.Message
     ''' <summary>
     ''' These four fields are independent WithEvents instances. A handler bound with Handles to one
     ''' of them does not receive events from the others.
@@ -51,15 +51,15 @@ Partial Public Class frmTrialAlertFa
     Friend WithEvents fdlDownloader_0 As FileDownloader
     Friend WithEvents fdlDownloader_1 As FileDownloader
     Friend WithEvents fdlDownloader_2 As FileDownloader
-    Friend WithEvents msgSent As Message
-    Friend WithEvents msgInvalid As Message
+    Friend WithEvents msgSent As TelvaLin.Message.Message
+    Friend WithEvents msgInvalid As TelvaLin.Message.Message
     Friend WithEvents fdlDownloader_3 As FileDownloader
-    Friend WithEvents msgSubmittedTrial As Message
-    Friend WithEvents msgAccessDir As Message
+    Friend WithEvents msgSubmittedTrial As TelvaLin.Message.Message
+    Friend WithEvents msgAccessDir As TelvaLin.Message.Message
     Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents LayoutControlItem40 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents EmptySpaceItem10 As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents msgErrorAct As Message
+    Friend WithEvents msgErrorAct As TelvaLin.Message.Message
     ''' <summary>
     ''' DefaultLookAndFeel sets the skin for every DevExpress control in the application that uses
     ''' the default look and feel, not only the controls on this dialog.
@@ -117,5 +117,48 @@ Partial Public Class frmTrialAlertFa
     Private _adImageTwo As Image
     Private _adImageThree As Image
     Private _logoImage As Image
+
+
+#Region "Advertisement"
+    ''' <summary>The advert shown in AdPictureOne (image size 328;248).</summary>
+    Public Property Advertise_0() As Image
+        Get
+            Return AdPictureOne.Image
+        End Get
+        Set(ByVal value As Image)
+            AdPictureOne.Image = value
+        End Set
+    End Property
+
+    ''' <summary>The advert shown in AdPictureTwo (image size 328;122).</summary>
+    Public Property Advertise_1() As Image
+        Get
+            Return AdPictureTwo.Image
+        End Get
+        Set(ByVal value As Image)
+            AdPictureTwo.Image = value
+        End Set
+    End Property
+
+    ''' <summary>The advert shown in AdPictureThree (image size 328;122).</summary>
+    Public Property Advertise_2() As Image
+        Get
+            Return AdPictureThree.Image
+        End Get
+        Set(ByVal value As Image)
+            AdPictureThree.Image = value
+        End Set
+    End Property
+
+    ''' <summary>The advert shown in PictureBox1 (image size 326;118).</summary>
+    Public Property Advertise_3() As Image
+        Get
+            Return PictureBox1.Image
+        End Get
+        Set(ByVal value As Image)
+            PictureBox1.Image = value
+        End Set
+    End Property
+#End Region
 
 End Class

@@ -158,4 +158,35 @@ Namespace DevExpress.XtraEditors
             ScrollBars = ScrollBars.Vertical
         End Sub
     End Class
+
+    Public Class ButtonEdit
+        Inherits TextEdit
+    End Class
+
+    Public Class ComboBoxEdit
+        Inherits TextEdit
+    End Class
+
+    Public Class CheckEdit
+        Inherits CheckBox
+
+        Public Sub New()
+            Properties = New Repository.RepositoryItem(Me)
+        End Sub
+
+        Public ReadOnly Property Properties As Repository.RepositoryItem
+        Public Property StyleController As Object
+    End Class
+
+    Public Class PictureEdit
+        Inherits PictureBox
+
+        Public Sub New()
+            Properties = New Repository.RepositoryItem(Me)
+            SizeMode = PictureBoxSizeMode.Zoom
+        End Sub
+
+        Public ReadOnly Property Properties As Repository.RepositoryItem
+        Public Property StyleController As Object
+    End Class
 End Namespace

@@ -1,0 +1,5 @@
+Namespace AboutForms
+    Public Class frmAbout
+        Inherits DevExpress.XtraEditors.XtraForm
+    End Class
+End Namespace

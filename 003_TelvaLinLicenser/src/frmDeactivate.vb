@@ -1,0 +1,3 @@
+Public Class frmDeactivate
+    Inherits DevExpress.XtraEditors.XtraForm
+End Class

@@ -1,0 +1,3 @@
+Public Class frmEnterReactivationCode
+    Inherits DevExpress.XtraEditors.XtraForm
+End Class

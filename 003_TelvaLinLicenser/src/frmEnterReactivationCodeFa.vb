@@ -1,0 +1,3 @@
+Public Class frmEnterReactivationCodeFa
+    Inherits DevExpress.XtraEditors.XtraForm
+End Class

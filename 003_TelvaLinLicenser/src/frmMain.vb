@@ -1,0 +1,6 @@
+''' <summary>Carries an activation from the trial alert dialogs to the Licenser, which passes it on as ProductActivated.</summary>
+Public Class frmMain
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Public Event SoftwareActivated()
+End Class

@@ -1,0 +1,3 @@
+Public Class frmOffers
+    Inherits DevExpress.XtraEditors.XtraForm
+End Class

@@ -1,0 +1,3 @@
+Public Class frmReactivate
+    Inherits DevExpress.XtraEditors.XtraForm
+End Class

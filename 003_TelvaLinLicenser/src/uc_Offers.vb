@@ -1,0 +1,3 @@
+Public Class uc_Offers
+    Inherits UserControl
+End Class
