@@ -55,6 +55,24 @@ Module Program
             .LockMode = TelvaLin.Licenser.LockModes.DaysExe}
         TelvaLin.Licenser.mduGeneralParameters.ExpirationDays = 30
         TelvaLin.Licenser.mduGeneralParameters.Executions = 50
+        Select Case If(args.Length > 0, args(0), "")
+            Case "show"
+                Console.WriteLine("ShowMessage: " & licenser.ShowMessage().ToString())
+                ' In Persian, shown over a host window, with the host's adverts.
+                TelvaLin.Licenser.mduGeneralParameters.Language = TelvaLin.Licenser.Languages.Persian
+                For i = 0 To 3
+                    Dim ad As New Bitmap(328, 122)
+                    Using g = Graphics.FromImage(ad)
+                        g.Clear(Color.FromArgb(60 * i, 120, 200))
+                        g.DrawString("Host advert " & i, New Font("DejaVu Sans", 14), Brushes.White, 10, 10)
+                    End Using
+                    CallByName(licenser, "Advertise_" & i, CallType.Let, ad)
+                Next
+                Using host As New Form
+                    Console.WriteLine("ShowMessage: " & licenser.ShowMessage(host).ToString())
+                End Using
+                Return
+        End Select
         Console.WriteLine("State: " & licenser._GetLicenseState().ToString())
         Console.WriteLine("Remaining days: " & TelvaLin.Licenser._GetRemaingDays())
         Console.WriteLine("Remaining executions: " & TelvaLin.Licenser._GetRemaingExecution())

@@ -84,4 +84,68 @@ Partial Public Class frmTrialAlert
     End Property
 #End Region
 
+
+#Region "Pages"
+    Private Sub frmTrialAlert_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        If SoftwareIcon IsNot Nothing Then Icon = SoftwareIcon
+        lblSoftware.Text = SoftwareName & " " & SoftwareVersion
+        lblDescription.Text = SoftwareDescription
+        LabelControl5.Text = String.Format("Trial: {0} days and {1} runs left.", _GetRemaingDays(), _GetRemaingExecution())
+        txtLicenseDetails.Text = "Software: " & SoftwareName & vbCrLf & "Version: " & SoftwareVersion & vbCrLf & "Computer: " & CpuLicensing.SecureCpuLicense.MachineId()
+        tmrAuto.Interval = 500
+        tmrAuto.Start()
+    End Sub
+
+    Private Sub btnOnline_Click(sender As Object, e As EventArgs) Handles btnOnline.Click
+        nvPages.SelectedPage = NavigationPage2
+    End Sub
+
+    Private Sub btnOfline_Click(sender As Object, e As EventArgs) Handles btnOfline.Click
+        nvPages.SelectedPage = NavigationPage4
+    End Sub
+
+    Private Sub btnTrial_Click(sender As Object, e As EventArgs) Handles btnTrial.Click
+        nvPages.SelectedPage = NavigationPage3
+    End Sub
+
+    Private Sub btnBack_Click(sender As Object, e As EventArgs) Handles btnBack.Click
+        nvPages.SelectedPage = NavigationPage1
+    End Sub
+
+    Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
+        Close()
+    End Sub
+
+    Private Sub btnNote_Click(sender As Object, e As EventArgs) Handles btnNote.Click, btnTrialAgreement.Click
+        Dim _agreement As New frmAgreement
+        _agreement.ShowDialog(Me)
+    End Sub
+
+    ''' <summary>The Offers button beside the offers on the choice page.</summary>
+    Private Sub SimpleButton1_Click(sender As Object, e As EventArgs) Handles SimpleButton1.Click
+        Dim _offers As New frmOffers
+        _offers.ShowDialog(Me)
+    End Sub
+#End Region
+
+#Region "Advertisement Download"
+    ''' <summary>Starts the advert download once the dialog is up.</summary>
+    Private Sub tmrAuto_Tick(sender As Object, e As EventArgs) Handles tmrAuto.Tick
+        tmrAuto.Stop()
+        If Not bgwAdvertisemenrt.IsBusy Then bgwAdvertisemenrt.RunWorkerAsync()
+    End Sub
+
+    Private Sub bgwAdvertisemenrt_DoWork(sender As Object, e As DoWorkEventArgs) Handles bgwAdvertisemenrt.DoWork
+        e.Result = Adverts.Fetch({FirstFileDownloader, SecondFileDownloader, ThirdFileDownloader, FourthFileDownloader})
+    End Sub
+
+    Private Sub bgwAdvertisemenrt_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles bgwAdvertisemenrt.RunWorkerCompleted
+        Dim _ads = DirectCast(e.Result, Image())
+        If _ads(0) IsNot Nothing Then Advertise_0 = _ads(0)
+        If _ads(1) IsNot Nothing Then Advertise_1 = _ads(1)
+        If _ads(2) IsNot Nothing Then Advertise_2 = _ads(2)
+        If _ads(3) IsNot Nothing Then Advertise_3 = _ads(3)
+    End Sub
+#End Region
+
 End Class

@@ -161,4 +161,62 @@ Partial Public Class frmTrialAlertFa
     End Property
 #End Region
 
+
+#Region "Pages"
+    Private Sub frmTrialAlertFa_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        If SoftwareIcon IsNot Nothing Then Icon = SoftwareIcon
+        lblSoftware.Text = SoftwareName & " " & SoftwareVersion
+        lblDescription.Text = SoftwareDescription
+        LabelControl5.Text = String.Format("آزمایشی: {0} روز و {1} اجرا باقی است.", _GetRemaingDays(), _GetRemaingExecution())
+        txtLicenseDetails.Text = "نرم‌افزار: " & SoftwareName & vbCrLf & "نسخه: " & SoftwareVersion & vbCrLf & "رایانه: " & CpuLicensing.SecureCpuLicense.MachineId()
+        tmrAuto.Interval = 500
+        tmrAuto.Start()
+    End Sub
+
+    Private Sub btnOnline_Click(sender As Object, e As EventArgs) Handles btnOnline.Click
+        nvPages.SelectedPage = NavigationPage2
+    End Sub
+
+    Private Sub btnOfline_Click(sender As Object, e As EventArgs) Handles btnOfline.Click
+        nvPages.SelectedPage = NavigationPage4
+    End Sub
+
+    Private Sub btnTrial_Click(sender As Object, e As EventArgs) Handles btnTrial.Click
+        nvPages.SelectedPage = NavigationPage3
+    End Sub
+
+    Private Sub btnBack_Click(sender As Object, e As EventArgs) Handles btnBack.Click
+        nvPages.SelectedPage = NavigationPage1
+    End Sub
+
+    Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
+        Close()
+    End Sub
+
+    Private Sub btnNote_Click(sender As Object, e As EventArgs) Handles btnNote.Click, btnTrialAgreement.Click
+        Dim _agreement As New frmAgreementFa
+        _agreement.ShowDialog(Me)
+    End Sub
+#End Region
+
+#Region "Advertisement Download"
+    ''' <summary>Starts the advert download once the dialog is up.</summary>
+    Private Sub tmrAuto_Tick(sender As Object, e As EventArgs) Handles tmrAuto.Tick
+        tmrAuto.Stop()
+        If Not bgwAdvertisemenrt.IsBusy Then bgwAdvertisemenrt.RunWorkerAsync()
+    End Sub
+
+    Private Sub bgwAdvertisemenrt_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles bgwAdvertisemenrt.DoWork
+        e.Result = Adverts.Fetch({fdlDownloader_0, fdlDownloader_1, fdlDownloader_2, fdlDownloader_3})
+    End Sub
+
+    Private Sub bgwAdvertisemenrt_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwAdvertisemenrt.RunWorkerCompleted
+        Dim _ads = DirectCast(e.Result, Image())
+        If _ads(0) IsNot Nothing Then Advertise_0 = _ads(0)
+        If _ads(1) IsNot Nothing Then Advertise_1 = _ads(1)
+        If _ads(2) IsNot Nothing Then Advertise_2 = _ads(2)
+        If _ads(3) IsNot Nothing Then Advertise_3 = _ads(3)
+    End Sub
+#End Region
+
 End Class

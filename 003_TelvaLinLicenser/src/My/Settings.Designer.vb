@@ -59,6 +59,13 @@ Namespace My
                 Return CType(Me("LicensePublicKey"), String)
             End Get
         End Property
+        ''' <summary>Where the trial alerts fetch their adverts (advert_0.png to advert_3.png); empty, none is fetched.</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")> _
+        Public ReadOnly Property AdvertAddress() As String
+            Get
+                Return CType(Me("AdvertAddress"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
