@@ -23,12 +23,8 @@ Public Class LicenceStateTests
         Directory.Delete(_folder, True)
     End Sub
 
-    ''' <summary>Writes a stored licence whose values are days from now, loads it as the current licence, and returns the host's Licenser.</summary>
     Private Function Stored(mode As LockModes, Optional startDays As Integer = 0, Optional lastRunDays As Integer = 0, Optional runs As Integer = 0, Optional extra As String = "") As Licenser
-        Dim file = Path.Combine(_folder, Guid.NewGuid().ToString("N") & ".lic")
-        IO.File.WriteAllText(file, "TrialStart=" & Now.AddDays(startDays).ToString("o") & vbLf & "LastRun=" & Now.AddDays(lastRunDays).ToString("o") & vbLf & "Runs=" & runs & vbLf & extra)
-        LicenseFile.Load(file)
-        Return New Licenser With {.LockMode = mode}
+        Return Licences.Stored(_folder, mode, startDays, lastRunDays, runs, extra)
     End Function
 
     <Fact>
