@@ -51,7 +51,8 @@ Module Program
             .Software = "Example",
             .Version = "1.0",
             .Description = "The example host of the TelvaLin libraries",
-            .Logo = New Bitmap(64, 64),
+            .Logo = SystemIcons.Information.ToBitmap(),
+            .Icon = SystemIcons.Information,
             .LockMode = TelvaLin.Licenser.LockModes.DaysExe}
         TelvaLin.Licenser.mduGeneralParameters.ExpirationDays = 30
         TelvaLin.Licenser.mduGeneralParameters.Executions = 50
@@ -72,6 +73,16 @@ Module Program
                     Console.WriteLine("ShowMessage: " & licenser.ShowMessage(host).ToString())
                 End Using
                 Return
+            Case "info"
+                licenser.ShowLicenseInfo()
+            Case "about"
+                licenser.ShowAbout()
+            Case "offers"
+                licenser.ShowOffers()
+            Case "deactivate"
+                licenser.DeactivateApp()
+            Case "reactivate"
+                Console.WriteLine("Reactivate: " & licenser.Reactivate(If(args.Length > 1, args(1), "")).ToString())
         End Select
         Console.WriteLine("State: " & licenser._GetLicenseState().ToString())
         Console.WriteLine("Remaining days: " & TelvaLin.Licenser._GetRemaingDays())

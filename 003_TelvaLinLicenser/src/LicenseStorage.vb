@@ -103,6 +103,26 @@ Namespace LicenseStorage
             Return Crypto.Verify(mduGeneralParameters.SoftwareName & "|" & CpuLicensing.SecureCpuLicense.MachineId(), Activation)
         End Function
 
+        ''' <summary>Stores licence as the activation when it verifies for this software on this machine.</summary>
+        Public Function Activate(licence As String) As Boolean
+            Dim previous = Activation
+            Activation = licence
+            If IsActivated() Then
+                Save()
+                Return True
+            End If
+            Activation = previous
+            Return False
+        End Function
+
+        ''' <summary>Deactivates an activated licence: the code to send for reactivation, or Nothing when it is not activated.</summary>
+        Public Function Deactivate() As String
+            If Deactivated OrElse Not IsActivated() Then Return Nothing
+            Deactivated = True
+            Save()
+            Return Convert.ToBase64String(Text.Encoding.UTF8.GetBytes("Deactivated|" & mduGeneralParameters.SoftwareName & "|" & CpuLicensing.SecureCpuLicense.MachineId()))
+        End Function
+
         Public Function GetState() As CpuLicenseState
             If Deactivated Then Return CpuLicenseState.PrepareActivated
             If IsActivated() Then Return CpuLicenseState.CpuActivated

@@ -258,6 +258,7 @@ Public Event ProductActivated()
             ' depending on Language. This overload sets their skin but not the advert images.
             Dim _dialog As New frmTrialAlert
             Dim _dialogfa As New frmTrialAlertFa
+            _frmMain = My.Forms.frmMain
         With _dialog
                 .DefaultLookAndFeel1.LookAndFeel.SkinName = Crypto.GetSkin
             End With
@@ -337,6 +338,7 @@ Public Event ProductActivated()
             ' shows each dialog as owned by _owner.
             Dim _dialog As New frmTrialAlert
             Dim _dialogfa As New frmTrialAlertFa
+            _frmMain = My.Forms.frmMain
 
             With _dialog
                 .Advertise_0 = Advertise_0

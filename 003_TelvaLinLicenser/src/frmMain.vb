@@ -3,4 +3,8 @@ Public Class frmMain
     Inherits DevExpress.XtraEditors.XtraForm
 
     Public Event SoftwareActivated()
+
+    Public Sub NotifyActivated()
+        RaiseEvent SoftwareActivated()
+    End Sub
 End Class

@@ -1,3 +1,5 @@
 Public Class frmOffers
-    Inherits DevExpress.XtraEditors.XtraForm
+    Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
+        Close()
+    End Sub
 End Class

@@ -1,3 +1,3 @@
+''' <summary>The offers on this software; shown by frmOffers and on the trial alerts' choice page.</summary>
 Public Class uc_Offers
-    Inherits UserControl
 End Class
