@@ -6,6 +6,7 @@ Imports System.Threading
 Friend Module UiThread
     Private ReadOnly Work As New BlockingCollection(Of Action)
     Private ReadOnly Worker As Thread = StartWorker()
+    Private ReadOnly Waiting As New List(Of Windows.Forms.Timer)
 
     Private Function StartWorker() As Thread
         Dim t As New Thread(Sub()
@@ -39,10 +40,11 @@ Friend Module UiThread
     ''' On the UI thread: once a window of type T shows, hands it to inspect, then closes it if inspect
     ''' left it open. What inspect throws is kept in failure.
     ''' </summary>
-    Public Sub WhenShown(Of T As Form)(inspect As Action(Of T), failure As StrongBox(Of Exception))
+    Public Sub WhenShown(Of T As Form)(inspect As Action(Of T), failure As StrongBox(Of Exception), Optional match As Func(Of T, Boolean) = Nothing)
         Dim timer As New Windows.Forms.Timer With {.Interval = 50}
+        Waiting.Add(timer)
         AddHandler timer.Tick, Sub()
-                                   Dim frm = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                                   Dim frm = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible AndAlso (match Is Nothing OrElse match(f)))
                                    If frm Is Nothing Then Return
                                    timer.Dispose()
                                    Try
@@ -56,13 +58,18 @@ Friend Module UiThread
         timer.Start()
     End Sub
 
-    ''' <summary>Makes the window-showing call on the UI thread and hands the first visible window of type T to inspect.</summary>
+    ''' <summary>Makes the window-showing call on the UI thread and hands the first visible window of type T to inspect; then stops waiting for any window.</summary>
     Public Function ShowAndInspect(Of T As Form, R)(show As Func(Of R), inspect As Action(Of T)) As R
         Dim result As R
         Dim failure As New StrongBox(Of Exception)
         Run(Sub()
                 WhenShown(inspect, failure)
-                result = show()
+                Try
+                    result = show()
+                Finally
+                    Waiting.ForEach(Sub(waiter) waiter.Dispose())
+                    Waiting.Clear()
+                End Try
             End Sub)
         If failure.Value IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure.Value).Throw()
         Return result

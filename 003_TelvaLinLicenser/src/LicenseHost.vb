@@ -6,12 +6,12 @@ Namespace LicenseHost
     Public Class TrialLicenseProvider
         Inherits LicenseProvider
 
-        Public Overrides Function GetLicense(context As LicenseContext, type As Type, instance As Object, allowExceptions As Boolean) As License
+        Public Overrides Function GetLicense(context As LicenseContext, type As Type, instance As Object, allowExceptions As Boolean) As System.ComponentModel.License
             Return New TrialLicense(type.FullName)
         End Function
 
         Private Class TrialLicense
-            Inherits License
+            Inherits System.ComponentModel.License
 
             Private ReadOnly _key As String
 

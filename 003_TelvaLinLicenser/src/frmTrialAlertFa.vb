@@ -169,6 +169,7 @@ Partial Public Class frmTrialAlertFa
         lblDescription.Text = SoftwareDescription
         LabelControl5.Text = String.Format("آزمایشی: {0} روز و {1} اجرا باقی است.", _GetRemaingDays(), _GetRemaingExecution())
         txtLicenseDetails.Text = "نرم‌افزار: " & SoftwareName & vbCrLf & "نسخه: " & SoftwareVersion & vbCrLf & "رایانه: " & CpuLicensing.SecureCpuLicense.MachineId()
+        _securityHelper = New MZSecurity
         tmrAuto.Interval = 500
         tmrAuto.Start()
     End Sub
@@ -216,6 +217,52 @@ Partial Public Class frmTrialAlertFa
         If _ads(1) IsNot Nothing Then Advertise_1 = _ads(1)
         If _ads(2) IsNot Nothing Then Advertise_2 = _ads(2)
         If _ads(3) IsNot Nothing Then Advertise_3 = _ads(3)
+    End Sub
+#End Region
+
+
+#Region "Activation"
+    Private Function ActivationFields() As String()
+        Return {"Serial=" & txtSerialNumber.Text, "Title=" & txtTitle.Text, "FirstName=" & txtFirstName.Text, "LastName=" & txtLastName.Text, "Country=" & txtCountry.Text,
+                "Email=" & txtEmail.Text, "Company=" & txtCompany.Text, "Mobile=" & txtMobile.Text, "Upgrade=" & chkUpgrade.Checked}
+    End Function
+
+    Private Function TrialFields() As String()
+        Return {"Serial=" & txtTrialSerial.Text, "Title=" & txtTitleTrial.Text, "FirstName=" & txtFirstNameTrial.Text, "LastName=" & txtLastNameTrial.Text,
+                "Country=" & txtCountrytrial.Text, "Email=" & txtEmailTrial.Text}
+    End Function
+
+    Private Function ActivationComplete() As Boolean
+        Return _securityHelper.IsComplete(Me, True, txtSerialNumber.Text, txtFirstName.Text, txtLastName.Text, txtEmail.Text, chkAgreement.Checked, msgInvalidSerial, msgInvalid)
+    End Function
+
+    Private Function TrialComplete() As Boolean
+        Return _securityHelper.IsComplete(Me, False, txtTrialSerial.Text, txtFirstNameTrial.Text, txtLastNameTrial.Text, txtEmailTrial.Text, chkTrialAgreement.Checked, msgInvalidSerial, msgInvalid)
+    End Function
+
+    Private Sub btnOnlineActivate_Click(sender As Object, e As EventArgs) Handles btnOnlineActivate.Click
+        If ActivationComplete() Then _securityHelper.SendOnline(Me, _securityHelper.CreateRequest("Activation", ActivationFields()), prgProgress, True, msgError, msgActivated, msgSent)
+    End Sub
+
+    Private Sub btnTrialOnline_Click(sender As Object, e As EventArgs) Handles btnTrialOnline.Click
+        If TrialComplete() Then _securityHelper.SendOnline(Me, _securityHelper.CreateRequest("Trial", TrialFields()), prgTrial, False, msgError, msgActivated, msgSent)
+    End Sub
+
+    Private Sub btnOfflineRequest_Click(sender As Object, e As EventArgs) Handles btnOfflineRequest.Click
+        If ActivationComplete() Then _securityHelper.SaveRequest(Me, _securityHelper.CreateRequest("Activation", ActivationFields()), msgRequestCreated, msgAccessDir, msgAccess)
+    End Sub
+
+    Private Sub btnTrialRequest_Click(sender As Object, e As EventArgs) Handles btnTrialRequest.Click
+        If TrialComplete() Then _securityHelper.SaveRequest(Me, _securityHelper.CreateRequest("Trial", TrialFields()), msgRequestCreated, msgAccessDir, msgAccess)
+    End Sub
+
+    ''' <summary>Activates with the licence entered on the offline page; one that does not verify changes nothing.</summary>
+    Private Sub btnActivate_Click(sender As Object, e As EventArgs) Handles btnActivate.Click
+        If _securityHelper.Activate(txtLicense.Text.Trim()) Then
+            msgActivated.Show(Me)
+        Else
+            msgErrorAct.Show(Me)
+        End If
     End Sub
 #End Region
 

@@ -66,6 +66,13 @@ Namespace My
                 Return CType(Me("AdvertAddress"), String)
             End Get
         End Property
+        ''' <summary>The licence server's ITransformService endpoint.</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8731/TransformService")> _
+        Public ReadOnly Property ServiceAddress() As String
+            Get
+                Return CType(Me("ServiceAddress"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
