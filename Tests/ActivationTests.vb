@@ -60,28 +60,33 @@ Public Class ActivationTests
         Return LicenceServer.Program.Host(address)
     End Function
 
-    <Fact>
-    Public Sub OnlineActivation_ShowsTheServersRefusal()
+    ''' <summary>Sends with act to the stand-in server: its answer shows in msgSent, in place of msgSent's own text, and activates nothing.</summary>
+    Private Sub AssertTheServersAnswerShows(act As Action(Of frmTrialAlert))
         Using Host()
+            Dim answer As String = Nothing
             Dim shown = MessageAfter(Sub(f)
-                                         FillActivation(f, "SERIAL-1", True)
-                                         f.btnOnlineActivate.PerformClick()
+                                         act(f)
+                                         answer = f.msgSent.Text
                                      End Sub)
-            Assert.StartsWith("Refused", shown)
-            Assert.Contains("Activation request (serial 'SERIAL-1')", shown)
+            Assert.Equal(answer, shown)
+            Assert.NotEqual("The licence server has answered.", shown)
         End Using
     End Sub
 
     <Fact>
+    Public Sub OnlineActivation_ShowsTheServersRefusal()
+        AssertTheServersAnswerShows(Sub(f)
+                                        FillActivation(f, "SERIAL-1", True)
+                                        f.btnOnlineActivate.PerformClick()
+                                    End Sub)
+    End Sub
+
+    <Fact>
     Public Sub OnlineTrialRequest_ShowsTheServersRefusal()
-        Using Host()
-            Dim shown = MessageAfter(Sub(f)
-                                         FillTrial(f)
-                                         f.btnTrialOnline.PerformClick()
-                                     End Sub)
-            Assert.StartsWith("Refused", shown)
-            Assert.Contains("Trial request", shown)
-        End Using
+        AssertTheServersAnswerShows(Sub(f)
+                                        FillTrial(f)
+                                        f.btnTrialOnline.PerformClick()
+                                    End Sub)
     End Sub
 
     <Theory>

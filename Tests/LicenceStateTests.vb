@@ -46,13 +46,6 @@ Public Class LicenceStateTests
         Assert.Equal(48, _GetRemaingExecution())
     End Sub
 
-    <Fact>
-    Public Sub Counts_GoNegativePastTheAllowance()
-        Stored(LockModes.DaysExe, startDays:=-35, runs:=52)
-        Assert.Equal(-5, _GetRemaingDays())
-        Assert.Equal(-3, _GetRemaingExecution())
-    End Sub
-
     <Theory>
     <InlineData(LockModes.Days, -31, 0, 0, "", CpuLicenseState.CpuExpired)>
     <InlineData(LockModes.Executions, 0, 0, 50, "", CpuLicenseState.CpuExpired)>

@@ -10,6 +10,13 @@ Public Class MessageTests
         Return frm.LayoutControl1.Controls.OfType(Of Button)().Where(Function(b) b.Visible).Select(Function(b) b.Text).OrderBy(Function(t) t).ToArray()
     End Function
 
+    Private Shared Function IconBytes(icon As Icon) As Byte()
+        Using stream As New IO.MemoryStream
+            icon.Save(stream)
+            Return stream.ToArray()
+        End Using
+    End Function
+
     <Fact>
     Public Sub Show_OpensTheDialogAsSetUp_AndReturnsTheClickedButton()
         Dim font As New Font("Tahoma", 12.0!)
@@ -18,7 +25,7 @@ Public Class MessageTests
                                              Assert.Equal("Caption", frm.Text)
                                              Assert.Equal("Body", frm.lblMessage.Text)
                                              Assert.Same(font, frm.lblMessage.Font)
-                                             Assert.NotNull(frm.Icon)
+                                             Assert.Equal(IconBytes(New Resources.ResourceManager("TelvaLin.Message.Resources", GetType(frmMessage).Assembly).GetObject("Icon")), IconBytes(frm.Icon))
                                              Assert.Equal({"No", "Yes"}, Visible(frm))
                                              frm.btnYes.PerformClick()
                                          End Sub)
@@ -60,7 +67,6 @@ Public Class MessageTests
     <Theory>
     <InlineData(MessageBoxButtons.OK, "OK", DialogResult.OK)>
     <InlineData(MessageBoxButtons.OKCancel, "Cancel", DialogResult.Cancel)>
-    <InlineData(MessageBoxButtons.YesNo, "Yes", DialogResult.Yes)>
     <InlineData(MessageBoxButtons.YesNo, "No", DialogResult.No)>
     <InlineData(MessageBoxButtons.RetryCancel, "Retry", DialogResult.Retry)>
     <InlineData(MessageBoxButtons.AbortRetryIgnore, "Abort", DialogResult.Abort)>

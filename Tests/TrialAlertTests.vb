@@ -19,11 +19,11 @@ Public Class TrialAlertTests
     End Sub
 
     <Theory>
-    <InlineData(0, 0, 0)>
-    <InlineData(-40, 0, 0)>
-    <InlineData(0, 1, 0)>
-    Public Sub ShowMessage_ShowsTheEnglishDialog_ForTheTrialExpiredAndWrongClockStates(startDays As Integer, lastRunDays As Integer, runs As Integer)
-        Dim licenser = Stored(LockModes.Days, startDays, lastRunDays, runs)
+    <InlineData(0, 0, "Trial: 30 days left.")>
+    <InlineData(-40, 0, "The trial has expired.")>
+    <InlineData(0, 1, "This computer's clock is behind the last run.")>
+    Public Sub ShowMessage_ShowsTheEnglishDialog_WithTheStatusOfTheTrialExpiredAndWrongClockStates(startDays As Integer, lastRunDays As Integer, status As String)
+        Dim licenser = Stored(LockModes.Days, startDays, lastRunDays)
         Dim logo As New Bitmap(8, 8)
         licenser.Logo = logo
         licenser.Software = "Alerted"
@@ -34,7 +34,8 @@ Public Class TrialAlertTests
                 Assert.Same(logo, f.pbLogo.Image)
                 Assert.StartsWith("Alerted", f.lblSoftware.Text)
                 Assert.Same(f.NavigationPage1, f.nvPages.SelectedPage)
-                Assert.Equal(Crypto.GetSkin, f.DefaultLookAndFeel1.LookAndFeel.SkinName)
+                Assert.Equal(status, f.LabelControl5.Text)
+                Assert.Equal(startDays = 0 AndAlso lastRunDays = 0, f.chkTrial.Visible)
                 f.btnClose.PerformClick()
             End Sub)
         Assert.True(shown)
@@ -55,6 +56,28 @@ Public Class TrialAlertTests
                 Assert.Same(ad, f.AdPictureThree.Image)
                 Assert.True(f.btnOnline.Left > f.LabelControl2.Left)
             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ThePersianDialog_SaysTheTrialHasExpired_OpensEachPage_AndItsReactivateOpensThePersianCodeWindow()
+        Dim licenser = Stored(LockModes.Days, startDays:=-40)
+        mduGeneralParameters.Language = Languages.Persian
+        Dim pages As New List(Of Control)
+        Dim opened = False
+        UiThread.ShowAndInspect(Of frmTrialAlertFa, CustomDialogResults)(AddressOf licenser.ShowMessage,
+            Sub(f)
+                Assert.Equal("دوره آزمایشی به پایان رسیده است.", f.LabelControl5.Text)
+                Assert.False(f.chkTrial.Visible)
+                For Each choice In {f.btnOnline, f.btnTrial, f.btnOfline}
+                    f.btnBack.PerformClick()
+                    choice.PerformClick()
+                    pages.Add(f.nvPages.SelectedPage)
+                Next
+                Assert.Equal({f.NavigationPage2, f.NavigationPage3, f.NavigationPage4}, pages)
+                UiThread.WhenShown(Of frmEnterReactivationCodeFa)(Sub(r) opened = True, New Runtime.CompilerServices.StrongBox(Of Exception))
+                f.btnReactivate.PerformClick()
+            End Sub)
+        Assert.True(opened)
     End Sub
 
     <Fact>

@@ -24,12 +24,13 @@ Namespace Global.TelvaLin.Tools
             AddHandler client.DownloadProgressChanged, Sub(s, e) RaiseEvent ProgressChanged(e.ProgressPercentage)
             AddHandler client.DownloadFileCompleted, Sub(s As Object, e As AsyncCompletedEventArgs)
                                                          client.Dispose()
+                                                         Dim ok = e.Error Is Nothing AndAlso Not e.Cancelled
+                                                         ' A failed download's file is gone before IsDownloading clears.
+                                                         If Not ok AndAlso IO.File.Exists(Path) Then IO.File.Delete(Path)
                                                          IsDownloading = False
-                                                         If e.Error Is Nothing AndAlso Not e.Cancelled Then
+                                                         If ok Then
                                                              RaiseEvent ProgressChanged(100)
                                                              RaiseEvent DownloadFinished()
-                                                         ElseIf IO.File.Exists(Path) Then
-                                                             IO.File.Delete(Path)
                                                          End If
                                                      End Sub
             IsDownloading = True

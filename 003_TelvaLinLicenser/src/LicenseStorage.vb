@@ -16,8 +16,8 @@ Namespace LicenseStorage
 
     ''' <summary>
     ''' The stored licence of this software: the trial's start, the runs so far, the clock of the last
-    ''' run, a deactivation and the activation. Loading a licence counts the run that a host started:
-    ''' once a process and file.
+    ''' run, a deactivation and the activation. Loading a licence counts the run that a host started;
+    ''' loading the current licence again counts nothing, but only the last loaded path is kept.
     ''' </summary>
     Public Class LicenseFile
         Private Shared _current As LicenseFile
@@ -55,9 +55,7 @@ Namespace LicenseStorage
 
         ''' <summary>Where this software's licence is stored when no licence file stands in the application folder.</summary>
         Public Shared Function StoredPath() As String
-            Dim folder = My.Settings.LicenseFolder
-            If folder = "" Then folder = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "TelvaLin")
-            Return Path.Combine(folder, mduGeneralParameters.SoftwareName & ".lic")
+            Return Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "TelvaLin", mduGeneralParameters.SoftwareName & ".lic")
         End Function
 
         ''' <summary>The licence loaded last, or else the stored one.</summary>

@@ -37,7 +37,7 @@ Public Class Licenser
             Get
                 ' These properties store their values in the shared module, so every Licenser
                 ' instance reads and writes the same name, logo, icon, version, extension and
-                ' description. Only LockMode is kept per instance.
+                ' description. LockMode is read per instance, but its setter hands it to the shared stored licence.
                 Return mduGeneralParameters.SoftwareLogo
             End Get
             Set(ByVal value As Drawing.Image)
@@ -112,7 +112,7 @@ Public Class Licenser
             End Set
         End Property
         ''' <summary>
-        ''' Each instance starts in Custom mode until the designer or caller sets another.
+        ''' Each instance reads Custom until the designer or caller sets another; the stored licence is judged by the mode set last.
         ''' </summary>
         Private _LockMode As LockModes = mduGeneralParameters.LockModes.Custom
 #End Region
@@ -591,6 +591,26 @@ End Class
         Dim _usage = LicenseStorage.LicenseFile.Current().GetExecutions()
         Dim _remain = _execution - _usage
             Return _remain
+    End Function
+#End Region
+#Region "Status"
+    ''' <summary>
+    ''' The trial alerts' status line for the loaded licence, in English or Persian: in the trial, what is
+    ''' left of what the lock mode counts; in the other states, the state.
+    ''' </summary>
+    Public Function _GetStatusLine(_language As Languages) As String
+        Dim fa = _language = Languages.Persian
+        Dim _days = If(LicenseStorage.LicenseFile.LockMode = LockModes.Dates, (ExpirationDate.Date - Now.Date).Days, _GetRemaingDays())
+        Select Case LicenseStorage.LicenseFile.Current().GetState()
+            Case LicenseStates.CpuLicenseState.CpuActivated : Return If(fa, "نرم‌افزار فعال است.", "The software is activated.")
+            Case LicenseStates.CpuLicenseState.CpuExpired : Return If(fa, "دوره آزمایشی به پایان رسیده است.", "The trial has expired.")
+            Case LicenseStates.CpuLicenseState.CpuWrongClock : Return If(fa, "ساعت رایانه از زمان آخرین اجرا عقب‌تر است.", "This computer's clock is behind the last run.")
+        End Select
+        Select Case LicenseStorage.LicenseFile.LockMode
+            Case LockModes.Executions : Return String.Format(If(fa, "آزمایشی: {0} اجرا باقی است.", "Trial: {0} runs left."), _GetRemaingExecution())
+            Case LockModes.DaysExe : Return String.Format(If(fa, "آزمایشی: {0} روز و {1} اجرا باقی است.", "Trial: {0} days and {1} runs left."), _days, _GetRemaingExecution())
+        End Select
+        Return String.Format(If(fa, "آزمایشی: {0} روز باقی است.", "Trial: {0} days left."), _days)
     End Function
 #End Region
 #End Region

@@ -90,7 +90,8 @@ Partial Public Class frmTrialAlert
         If SoftwareIcon IsNot Nothing Then Icon = SoftwareIcon
         lblSoftware.Text = SoftwareName & " " & SoftwareVersion
         lblDescription.Text = SoftwareDescription
-        LabelControl5.Text = String.Format("Trial: {0} days and {1} runs left.", _GetRemaingDays(), _GetRemaingExecution())
+        LabelControl5.Text = _GetStatusLine(Languages.English)
+        chkTrial.Visible = LicenseStorage.LicenseFile.Current().GetState() = LicenseStates.CpuLicenseState.CpuTrial
         txtLicenseDetails.Text = "Software: " & SoftwareName & vbCrLf & "Version: " & SoftwareVersion & vbCrLf & "Computer: " & CpuLicensing.SecureCpuLicense.MachineId()
         _security = New MZSecurity
         tmrAuto.Interval = 500

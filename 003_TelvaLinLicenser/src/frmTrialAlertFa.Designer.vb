@@ -452,7 +452,6 @@ Partial Class frmTrialAlertFa
         Me.MinimizeBox = False
         Me.Name = "frmTrialAlertFa"
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.RightToLeftLayout = True
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "مجوز نرم‌افزار"
         Me.ResumeLayout(False)

@@ -167,7 +167,8 @@ Partial Public Class frmTrialAlertFa
         If SoftwareIcon IsNot Nothing Then Icon = SoftwareIcon
         lblSoftware.Text = SoftwareName & " " & SoftwareVersion
         lblDescription.Text = SoftwareDescription
-        LabelControl5.Text = String.Format("آزمایشی: {0} روز و {1} اجرا باقی است.", _GetRemaingDays(), _GetRemaingExecution())
+        LabelControl5.Text = _GetStatusLine(Languages.Persian)
+        chkTrial.Visible = LicenseStorage.LicenseFile.Current().GetState() = LicenseStates.CpuLicenseState.CpuTrial
         txtLicenseDetails.Text = "نرم‌افزار: " & SoftwareName & vbCrLf & "نسخه: " & SoftwareVersion & vbCrLf & "رایانه: " & CpuLicensing.SecureCpuLicense.MachineId()
         _securityHelper = New MZSecurity
         tmrAuto.Interval = 500
@@ -263,6 +264,11 @@ Partial Public Class frmTrialAlertFa
         Else
             msgErrorAct.Show(Me)
         End If
+    End Sub
+
+    Private Sub btnReactivate_Click(sender As Object, e As EventArgs) Handles btnReactivate.Click
+        Dim _reactivation As New frmEnterReactivationCodeFa
+        _reactivation.ShowDialog(Me)
     End Sub
 #End Region
 

@@ -44,21 +44,6 @@ Namespace My
             End Get
         End Property
 
-        ''' <summary>The folder of the stored licences; empty means TelvaLin in the user's application data.</summary>
-        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")> _
-        Public ReadOnly Property LicenseFolder() As String
-            Get
-                Return CType(Me("LicenseFolder"), String)
-            End Get
-        End Property
-
-        ''' <summary>The licence server's public RSA key (XML) that activations must verify against; empty, nothing verifies.</summary>
-        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")> _
-        Public ReadOnly Property LicensePublicKey() As String
-            Get
-                Return CType(Me("LicensePublicKey"), String)
-            End Get
-        End Property
         ''' <summary>Where the trial alerts fetch their adverts (advert_0.png to advert_3.png); empty, none is fetched.</summary>
         <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")> _
         Public ReadOnly Property AdvertAddress() As String
