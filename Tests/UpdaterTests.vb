@@ -35,6 +35,7 @@ Public Class UpdaterTests
         Using server As New LocalServer(setup)
             TelvaLin.Updater.My.MySettings.Default("ConnectionCheckAddress") = server.Address
             Dim frm = NewDialog(server.Address, "other.txt", name)
+            frm.UpdateList(1).Hash = BitConverter.ToString(Security.Cryptography.SHA256.Create().ComputeHash(setup)).Replace("-", "").ToLowerInvariant()
             Dim exited = False, disabledWhileRunning = False, progress = 0
             AddHandler frm.fdlDownloader.DownloadStarted, Sub() disabledWhileRunning = Not frm.btnDownload.Enabled
             AddHandler frm.ExitAppliation, Sub()
@@ -58,6 +59,32 @@ Public Class UpdaterTests
             Assert.Equal(setup, File.ReadAllBytes(target))
         End Using
         File.Delete(target)
+    End Sub
+
+    <Fact>
+    Public Sub Download_OfAFileUnlikeItsHash_DeletesIt_StartsNothing_AndShowsMsgMismatch()
+        Dim name = "telvalin-update-" & Guid.NewGuid().ToString("N") & ".txt"
+        Using server As New LocalServer(New Byte() {1, 2, 3})
+            TelvaLin.Updater.My.MySettings.Default("ConnectionCheckAddress") = server.Address
+            Dim frm = NewDialog(server.Address, name)
+            frm.UpdateList(0).Hash = BitConverter.ToString(Security.Cryptography.SHA256.Create().ComputeHash(New Byte() {1, 2})).Replace("-", "")
+            Dim exited = False, message As String = Nothing
+            AddHandler frm.ExitAppliation, Sub() exited = True
+            UiThread.ShowAndInspect(Of frmUpdate, DialogResult)(AddressOf frm.ShowDialog,
+                Sub(f)
+                    f.lstUpdates.SelectedIndex = 0
+                    UiThread.WhenShown(Of frmMessage)(Sub(m) message = m.lblMessage.Text, New Runtime.CompilerServices.StrongBox(Of Exception))
+                    f.btnDownload.PerformClick()
+                    Dim until = DateTime.Now.AddSeconds(20)
+                    While message Is Nothing AndAlso Not exited AndAlso DateTime.Now < until
+                        Application.DoEvents()
+                        Threading.Thread.Sleep(20)
+                    End While
+                End Sub)
+            Assert.Equal(frm.msgMismatch.Text, message)
+            Assert.False(exited)
+            Assert.False(File.Exists(Path.Combine(Path.GetTempPath(), name)))
+        End Using
     End Sub
 
     <Fact>

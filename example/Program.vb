@@ -31,12 +31,14 @@ Module Program
     Sub ShowUpdate()
         ' README's server serves this program's folder; its Example.exe stands for the setup.
         Const server = "http://127.0.0.1:8765/"
+        Dim setupHash = BitConverter.ToString(Security.Cryptography.SHA256.Create().ComputeHash(IO.File.ReadAllBytes(Reflection.Assembly.GetExecutingAssembly().Location))).Replace("-", "")
         Dim frm As New TelvaLin.Updater.frmUpdate
         For Each version In {"1.1", "1.2"}
             frm.UpdateList.Add(New TelvaLin.Updater.Update With {
                 .Version = version,
                 .FileName = "TelvaLinSetup-" & version & ".exe",
                 .Link = server & "Example.exe",
+                .Hash = setupHash,
                 .Changes = "Version " & version & ":" & vbCrLf & "- fixes and improvements of " & version})
         Next
         AddHandler frm.ExitAppliation, Sub()

@@ -116,8 +116,8 @@ Public Property Font() As System.Drawing.Font
 #Region "Hàm"
 
     ''' <summary>
-    ''' Each call builds a fresh dialog, so property changes made between calls take effect on the
-    ''' next Show.
+    ''' Each call builds a fresh dialog, disposed of once it closes, so property changes made between
+    ''' calls take effect on the next Show.
     ''' </summary>
     Public Function Show() As DialogResult
         Dim frm As New frmMessage
@@ -139,7 +139,9 @@ Public Property Font() As System.Drawing.Font
         ' Title becomes the window caption; Text becomes the message body.
         frm.Text = Me._Title
         frm.Message = _Text
-        Return frm.ShowDialog
+        Dim result As DialogResult = frm.ShowDialog
+        frm.Dispose()
+        Return result
     End Function
 
     ''' <summary>
@@ -163,7 +165,9 @@ Public Property Font() As System.Drawing.Font
         frm.DialogFont = Me._Font
         frm.Text = Me._Title
         frm.Message = _Text
-        Return frm.ShowDialog(owner)
+        Dim result As DialogResult = frm.ShowDialog(owner)
+        frm.Dispose()
+        Return result
     End Function
 
 #End Region

@@ -36,6 +36,7 @@ Partial Class frmUpdate
         Me.fdlDownloader = New TelvaLin.Tools.FileDownloader()
         Me.msgConnection = New TelvaLin.Message.Message()
         Me.msgNoUpdate = New TelvaLin.Message.Message()
+        Me.msgMismatch = New TelvaLin.Message.Message()
         CType(Me.lstUpdates, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.LayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.LayoutControl1.SuspendLayout()
@@ -220,6 +221,16 @@ Partial Class frmUpdate
         Me.msgNoUpdate.Title = "Update"
         Me.msgNoUpdate.WinLocation = System.Windows.Forms.FormStartPosition.CenterScreen
         '
+        'msgMismatch
+        '
+        Me.msgMismatch.Buttons = System.Windows.Forms.MessageBoxButtons.OK
+        Me.msgMismatch.Font = New System.Drawing.Font("Tahoma", 9.75!)
+        Me.msgMismatch.FormLocation = New System.Drawing.Point(0, 0)
+        Me.msgMismatch.ParentForm = Nothing
+        Me.msgMismatch.Text = "The downloaded file does not match the update list, so it was deleted and not started."
+        Me.msgMismatch.Title = "Update"
+        Me.msgMismatch.WinLocation = System.Windows.Forms.FormStartPosition.CenterScreen
+        '
         'frmUpdate
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -264,4 +275,5 @@ Partial Class frmUpdate
     Friend WithEvents fdlDownloader As TelvaLin.Tools.FileDownloader
     Friend WithEvents msgConnection As TelvaLin.Message.Message
     Friend WithEvents msgNoUpdate As TelvaLin.Message.Message
+    Friend WithEvents msgMismatch As TelvaLin.Message.Message
 End Class

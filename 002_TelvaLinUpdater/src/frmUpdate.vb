@@ -4,6 +4,7 @@ Imports System.Net
 Public Class frmUpdate
 #Region "Private Members"
     Private _List As New List(Of Update) With {.Capacity = 0}
+    Private _Hash As String = ""
 #End Region
 
 #Region "Public Properties"
@@ -38,6 +39,7 @@ Public Class frmUpdate
             End If
             fdlDownloader.URL = UpdateList.Item(lstUpdates.SelectedIndex).Link
             fdlDownloader.Path = targetPath
+            _Hash = UpdateList.Item(lstUpdates.SelectedIndex).Hash
             If (CheckForInternetConnection) Then
                 fdlDownloader.StartDownload()
             Else
@@ -48,7 +50,7 @@ Public Class frmUpdate
     End Sub
 
     Private Sub lstUpdates_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstUpdates.SelectedIndexChanged
-        txtLog.Text = UpdateList.Item(lstUpdates.SelectedIndex).Changes
+        If (lstUpdates.SelectedIndex >= 0) Then txtLog.Text = UpdateList.Item(lstUpdates.SelectedIndex).Changes
     End Sub
 
     Private Sub fdlDownloader_ProgressChanged(_Progress As Integer) Handles fdlDownloader.ProgressChanged
@@ -61,6 +63,16 @@ Public Class frmUpdate
 
     Private Sub fdlDownloader_DownloadFinished() Handles fdlDownloader.DownloadFinished
         btnDownload.Enabled = True
+        ' Only the file that the update list names by its SHA-256 is started.
+        Dim hash As String
+        Using sha = System.Security.Cryptography.SHA256.Create(), stream = File.OpenRead(fdlDownloader.Path)
+            hash = BitConverter.ToString(sha.ComputeHash(stream)).Replace("-", "")
+        End Using
+        If Not String.Equals(hash, _Hash, StringComparison.OrdinalIgnoreCase) Then
+            File.Delete(fdlDownloader.Path)
+            msgMismatch.Show(Me)
+            Return
+        End If
         Process.Start(fdlDownloader.Path)
         RaiseEvent ExitAppliation()
     End Sub
