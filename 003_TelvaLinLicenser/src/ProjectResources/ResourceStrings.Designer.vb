@@ -60,7 +60,7 @@ Namespace Global.ProjectResources
         '''<summary>
         '''  Tra cứu 1 tài nguyên bản địa hóa kiểu Bitmap.
         '''</summary>
-        Friend ReadOnly Property EnableIcon() As System.Drawing.Bitmap
+        Friend ReadOnly Property En() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceStore.GetObject("En", resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
@@ -70,7 +70,7 @@ Namespace Global.ProjectResources
         '''<summary>
         '''  Tra cứu 1 tài nguyên bản địa hóa kiểu Bitmap.
         '''</summary>
-        Friend ReadOnly Property FavoriteIcon() As System.Drawing.Bitmap
+        Friend ReadOnly Property Fa() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceStore.GetObject("Fa", resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
@@ -80,7 +80,7 @@ Namespace Global.ProjectResources
         '''<summary>
         '''  Tra cứu 1 tài nguyên bản địa hóa kiểu Bitmap.
         '''</summary>
-        Friend ReadOnly Property GreenIcon() As System.Drawing.Bitmap
+        Friend ReadOnly Property Gr() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceStore.GetObject("Gr", resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
