@@ -1,7 +1,7 @@
 Partial Class frmTrialAlertFa
     Inherits DevExpress.XtraEditors.XtraForm
 
-    'Description: Führt die Methode zum Bereinigen für die Kompon|Cleanup running|Nettoie en cours d'exécution
+    'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing AndAlso _components IsNot Nothing Then
