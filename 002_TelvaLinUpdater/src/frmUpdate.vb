@@ -45,7 +45,6 @@ Public Class frmUpdate
             Else
                 msgConnection.Show(Me)
             End If
-        Else
         End If
     End Sub
 
